@@ -1,0 +1,199 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class InsertPhone
+    Inherits System.Windows.Forms.UserControl
+
+    'UserControl overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
+        Me.TableLayoutPanel3 = New System.Windows.Forms.TableLayoutPanel()
+        Me.SaveButton = New WinFormComponent.RegularButton(Me.components)
+        Me.ResetButton = New WinFormComponent.RegularButton(Me.components)
+        Me.RegularLabel1 = New WinFormComponent.Label.RegularLabel(Me.components)
+        Me.UserIdTextBox = New System.Windows.Forms.TextBox()
+        Me.RegularLabel2 = New WinFormComponent.Label.RegularLabel(Me.components)
+        Me.PhoneMaskedBox = New System.Windows.Forms.MaskedTextBox()
+        Me.TableLayoutPanel1.SuspendLayout()
+        Me.TableLayoutPanel2.SuspendLayout()
+        Me.TableLayoutPanel3.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'TableLayoutPanel1
+        '
+        Me.TableLayoutPanel1.ColumnCount = 1
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel1.Controls.Add(Me.TableLayoutPanel2, 0, 1)
+        Me.TableLayoutPanel1.Controls.Add(Me.TableLayoutPanel3, 0, 2)
+        Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 0)
+        Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        Me.TableLayoutPanel1.RowCount = 3
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 50.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 50.0!))
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(870, 400)
+        Me.TableLayoutPanel1.TabIndex = 0
+        '
+        'TableLayoutPanel2
+        '
+        Me.TableLayoutPanel2.ColumnCount = 3
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 150.0!))
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 150.0!))
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
+        Me.TableLayoutPanel2.Controls.Add(Me.RegularLabel1, 1, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.UserIdTextBox, 1, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.RegularLabel2, 1, 2)
+        Me.TableLayoutPanel2.Controls.Add(Me.PhoneMaskedBox, 1, 3)
+        Me.TableLayoutPanel2.Location = New System.Drawing.Point(3, 53)
+        Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
+        Me.TableLayoutPanel2.RowCount = 5
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 30.0!))
+        Me.TableLayoutPanel2.Size = New System.Drawing.Size(864, 294)
+        Me.TableLayoutPanel2.TabIndex = 0
+        '
+        'TableLayoutPanel3
+        '
+        Me.TableLayoutPanel3.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TableLayoutPanel3.ColumnCount = 2
+        Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.TableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.TableLayoutPanel3.Controls.Add(Me.SaveButton, 1, 0)
+        Me.TableLayoutPanel3.Controls.Add(Me.ResetButton, 0, 0)
+        Me.TableLayoutPanel3.Location = New System.Drawing.Point(3, 353)
+        Me.TableLayoutPanel3.Name = "TableLayoutPanel3"
+        Me.TableLayoutPanel3.RowCount = 1
+        Me.TableLayoutPanel3.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel3.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 20.0!))
+        Me.TableLayoutPanel3.Size = New System.Drawing.Size(864, 44)
+        Me.TableLayoutPanel3.TabIndex = 1
+        '
+        'SaveButton
+        '
+        Me.SaveButton.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.SaveButton.BackColor = System.Drawing.Color.Transparent
+        Me.SaveButton.FlatAppearance.BorderSize = 0
+        Me.SaveButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
+        Me.SaveButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
+        Me.SaveButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.SaveButton.Font = New System.Drawing.Font("Century Gothic", 10.0!)
+        Me.SaveButton.ForeColor = System.Drawing.Color.White
+        Me.SaveButton.Location = New System.Drawing.Point(435, 7)
+        Me.SaveButton.Name = "SaveButton"
+        Me.SaveButton.Size = New System.Drawing.Size(75, 30)
+        Me.SaveButton.TabIndex = 0
+        Me.SaveButton.Text = "Save"
+        Me.SaveButton.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.SaveButton.UseVisualStyleBackColor = False
+        '
+        'ResetButton
+        '
+        Me.ResetButton.Anchor = System.Windows.Forms.AnchorStyles.Right
+        Me.ResetButton.BackColor = System.Drawing.Color.Transparent
+        Me.ResetButton.FlatAppearance.BorderSize = 0
+        Me.ResetButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
+        Me.ResetButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
+        Me.ResetButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.ResetButton.Font = New System.Drawing.Font("Century Gothic", 10.0!)
+        Me.ResetButton.ForeColor = System.Drawing.Color.White
+        Me.ResetButton.Location = New System.Drawing.Point(354, 7)
+        Me.ResetButton.Name = "ResetButton"
+        Me.ResetButton.Size = New System.Drawing.Size(75, 30)
+        Me.ResetButton.TabIndex = 1
+        Me.ResetButton.Text = "Reset"
+        Me.ResetButton.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.ResetButton.UseVisualStyleBackColor = False
+        '
+        'RegularLabel1
+        '
+        Me.RegularLabel1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.RegularLabel1.AutoSize = True
+        Me.RegularLabel1.BackColor = System.Drawing.Color.Transparent
+        Me.RegularLabel1.Font = New System.Drawing.Font("Century Gothic", 10.0!)
+        Me.RegularLabel1.ForeColor = System.Drawing.Color.White
+        Me.RegularLabel1.Location = New System.Drawing.Point(153, 9)
+        Me.RegularLabel1.Name = "RegularLabel1"
+        Me.RegularLabel1.Size = New System.Drawing.Size(68, 21)
+        Me.RegularLabel1.TabIndex = 0
+        Me.RegularLabel1.Text = "User ID"
+        Me.RegularLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'UserIdTextBox
+        '
+        Me.UserIdTextBox.Location = New System.Drawing.Point(153, 33)
+        Me.UserIdTextBox.Name = "UserIdTextBox"
+        Me.UserIdTextBox.Size = New System.Drawing.Size(266, 22)
+        Me.UserIdTextBox.TabIndex = 1
+        '
+        'RegularLabel2
+        '
+        Me.RegularLabel2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.RegularLabel2.AutoSize = True
+        Me.RegularLabel2.BackColor = System.Drawing.Color.Transparent
+        Me.RegularLabel2.Font = New System.Drawing.Font("Century Gothic", 10.0!)
+        Me.RegularLabel2.ForeColor = System.Drawing.Color.White
+        Me.RegularLabel2.Location = New System.Drawing.Point(153, 69)
+        Me.RegularLabel2.Name = "RegularLabel2"
+        Me.RegularLabel2.Size = New System.Drawing.Size(176, 21)
+        Me.RegularLabel2.TabIndex = 2
+        Me.RegularLabel2.Text = "New Phone Number"
+        Me.RegularLabel2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'PhoneMaskedBox
+        '
+        Me.PhoneMaskedBox.Location = New System.Drawing.Point(153, 93)
+        Me.PhoneMaskedBox.Mask = "99 0000 0000"
+        Me.PhoneMaskedBox.Name = "PhoneMaskedBox"
+        Me.PhoneMaskedBox.Size = New System.Drawing.Size(266, 22)
+        Me.PhoneMaskedBox.TabIndex = 9
+        '
+        'InsertPhone
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(8.0!, 16.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.Transparent
+        Me.Controls.Add(Me.TableLayoutPanel1)
+        Me.Name = "InsertPhone"
+        Me.Size = New System.Drawing.Size(870, 400)
+        Me.TableLayoutPanel1.ResumeLayout(False)
+        Me.TableLayoutPanel2.ResumeLayout(False)
+        Me.TableLayoutPanel2.PerformLayout()
+        Me.TableLayoutPanel3.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SaveButton As WinFormComponent.RegularButton
+    Friend WithEvents ResetButton As WinFormComponent.RegularButton
+    Friend WithEvents RegularLabel1 As WinFormComponent.Label.RegularLabel
+    Friend WithEvents UserIdTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents RegularLabel2 As WinFormComponent.Label.RegularLabel
+    Friend WithEvents PhoneMaskedBox As System.Windows.Forms.MaskedTextBox
+
+End Class

@@ -1,0 +1,38 @@
+Imports WinFormComponent
+Imports PhDir.Model
+Imports PhDir.Repository
+
+Public Class InsertPhone
+
+    Private Property PhoneRepository As PhoneRepository
+    Public Sub New()
+        InitializeComponent()
+        Me.PhoneRepository = PhDir.Main.Instance.PhoneRepository
+
+        SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint Or ControlStyles.OptimizedDoubleBuffer, True)
+    End Sub
+
+    Private Sub ResetButton_Click(sender As Object, e As EventArgs) Handles ResetButton.Click
+        UserIdTextBox.Text = String.Empty
+        PhoneMaskedBox.Text = String.Empty
+    End Sub
+
+    Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
+        Dim transResult As Boolean
+        Dim phone As Phone
+        Dim user As User
+        Dim userId As Integer = 0
+        ' If the ID is empty or not a whole number, TryParse leaves userId at 0 and the insert
+        ' still runs.
+        Integer.TryParse(UserIdTextBox.Text, userId)
+        user = New User With {.UserId = userId}
+        ' Text keeps the mask's literal spaces, so a full entry is saved like "02 1234 5678".
+        phone = New Phone With {.User = user, .PhoneNumber = PhoneMaskedBox.Text}
+        transResult = PhoneRepository.Insert(phone)
+        If transResult Then
+            MessageBox.Show("Operation Succeed")
+        Else
+            MessageBox.Show("Operation Failed")
+        End If
+    End Sub
+End Class
