@@ -6,7 +6,7 @@ Public Class Main
     Public ReadOnly UserRepository As New UserRepository
 
 	Private Sub New()
-
+		SetupPhoneDb()
     End Sub
 
 #Region "Singleton Class"

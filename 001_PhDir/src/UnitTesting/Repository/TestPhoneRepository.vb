@@ -5,6 +5,7 @@ Namespace UnitTesting.Repository
 Public Class TestPhoneRepository
 #Region "Unit Testing"
 #Region "Select Phones"
+    <Order(1)>
     <Test()>
     Public Sub TotalSelectAllPhonesEqualTo26()
         Dim expected As Integer
@@ -168,6 +169,7 @@ Public Class TestPhoneRepository
         Assert.IsFalse(actual)
     End Sub
 
+    <Order(2)>
     <Test()>
     Public Sub InsertDummyPhoneShouldSuccess()
         Dim actual As Boolean
@@ -236,6 +238,7 @@ Public Class TestPhoneRepository
         Assert.IsFalse(actual)
     End Sub
 
+    <Order(3)>
     <Test()>
     Public Sub UpdateDummyPhoneShouldSuccess()
         Dim actual As Boolean
@@ -277,6 +280,7 @@ Public Class TestPhoneRepository
         Assert.IsFalse(actual)
     End Sub
 
+    <Order(4)>
     <Test()>
     Public Sub DeleteDummyPhoneNumberShouldSuccess()
         Dim actual As Boolean

@@ -96,6 +96,7 @@ Public Class TestUserRepository
         Assert.IsFalse(actual)
     End Sub
 
+    <Order(1)>
     <Test()>
     Public Sub UpdateExistingUserShouldSuccess()
         Dim actual As Boolean
@@ -132,6 +133,7 @@ Public Class TestUserRepository
         Assert.IsFalse(actual)
     End Sub
 
+    <Order(2)>
     <Test()>
     Public Sub DeleteExistingUserShouldSuccess()
         Dim actual As Boolean
