@@ -27,7 +27,7 @@ Partial Public Class Form
     Friend WithEvents TestingControl As TestingControl
 
     ''' <summary>
-    ''' Every screen is 870x400 at (0,0), the same size as ContentPanel, so they sit stacked and
+    ''' Every screen sits at (0,0) with ContentPanel's size, as scaled, so they sit stacked and
     ''' only visibility decides which one shows. HomeControl is the only screen not hidden at start.
     ''' </summary>
     Sub InitializeContentControls()
@@ -55,28 +55,28 @@ Partial Public Class Form
         ' Set to Me in the constructor once this method returns.
         HomeControl.MainForm = Nothing
         HomeControl.Name = "HomeControl"
-        HomeControl.Size = New Size(870, 400)
+        HomeControl.Size = ContentPanel.Size
         HomeControl.TabIndex = 0
 
 
         InsertUser.BackColor = Color.Transparent
         InsertUser.Location = New Point(0, 0)
         InsertUser.Name = "InsertUser"
-        InsertUser.Size = New Size(870, 400)
+        InsertUser.Size = ContentPanel.Size
         InsertUser.TabIndex = 1
         InsertUser.Visible = False
 
         InsertPhone.BackColor = Color.Transparent
         InsertPhone.Location = New Point(0, 0)
         InsertPhone.Name = "InsertPhone"
-        InsertPhone.Size = New Size(870, 400)
+        InsertPhone.Size = ContentPanel.Size
         InsertPhone.TabIndex = 2
         InsertPhone.Visible = False
 
         Search.BackColor = Color.Transparent
         Search.Location = New Point(0, 0)
         Search.Name = "Search"
-        Search.Size = New Size(870, 400)
+        Search.Size = ContentPanel.Size
         Search.TabIndex = 3
         Search.Visible = False
         Search.MainForm = Me
@@ -84,21 +84,21 @@ Partial Public Class Form
         EditName.BackColor = Color.Transparent
         EditName.Location = New Point(0, 0)
         EditName.Name = "EditName"
-        EditName.Size = New Size(870, 400)
+        EditName.Size = ContentPanel.Size
         EditName.TabIndex = 4
         EditName.Visible = False
 
         EditPhone.BackColor = Color.Transparent
         EditPhone.Location = New Point(0, 0)
         EditPhone.Name = "EditPhone"
-        EditPhone.Size = New Size(870, 400)
+        EditPhone.Size = ContentPanel.Size
         EditPhone.TabIndex = 5
         EditPhone.Visible = False
 
         TesterLogin.BackColor = Color.Transparent
         TesterLogin.Location = New Point(0, 0)
         TesterLogin.Name = "TesterLogin"
-        TesterLogin.Size = New Size(870, 400)
+        TesterLogin.Size = ContentPanel.Size
         TesterLogin.TabIndex = 6
         TesterLogin.Visible = False
         TesterLogin.MainForm = Me
@@ -106,7 +106,7 @@ Partial Public Class Form
         TestingControl.BackColor = Color.Transparent
         TestingControl.Location = New Point(0, 0)
         TestingControl.Name = "TestingControl"
-        TestingControl.Size = New Size(870, 400)
+        TestingControl.Size = ContentPanel.Size
         TestingControl.TabIndex = 7
         TestingControl.Visible = False
         TestingControl.MainForm = Me

@@ -45,6 +45,21 @@ Public Class TestingControl
         TimeResultLabel.Text = String.Empty
     End Sub
 
+    ''' <summary>
+    ''' Times the search the combo names, "Plain phone number" or "Encrypted phone number".
+    ''' </summary>
+    Private Sub SearchButton_Click(sender As Object, e As EventArgs)
+        Dim executionTime As TimeSpan
+        If SearchByComboBox.SelectedIndex = 1 Then
+            Phones = PhoneRepository.TimingSearch(SearchTextBox.Text, AddressOf PhoneRepository.SearchEncrypted, executionTime)
+        Else
+            Phones = PhoneRepository.TimingSearch(SearchTextBox.Text, AddressOf PhoneRepository.SearchPlain, executionTime)
+        End If
+
+        PopulatePhoneTable(Phones)
+        TimeResultLabel.Text = String.Format("Execution time: {0} ms", executionTime.TotalMilliseconds)
+    End Sub
+
     Private Sub PopulatePhoneTable(ByVal phones As List(Of Phone))
         PhoneTable.Rows.Clear()
 
