@@ -66,27 +66,23 @@ Public Class InsertUser
 #Region "TextBox"
 
 #Region "Name"
-	Private Sub NameTextBox_Validated(sender As Object, e As System.EventArgs) Handles NameTextBox.Validated
-		' Each box has its own provider, so clearing one leaves the other's error in place.
-		Me.NameTextBoxErrorProvider.Clear()
-	End Sub
-
 	Private Sub NameTextBox_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles NameTextBox.Validating
 		If Me.NameTextBox.Text = String.Empty Then
 			Me.NameTextBoxErrorProvider.SetError(Me.NameTextBox, "Name is required")
+		Else
+			' Each box has its own provider, so clearing one leaves the other's error in place.
+			Me.NameTextBoxErrorProvider.Clear()
 		End If
 	End Sub
 #End Region
 
 #Region "Phone"
 
-	Private Sub PhoneMaskedBox_Validated(sender As Object, e As System.EventArgs) Handles PhoneMaskedBox.Validated
-		Me.PhoneErrorProvider.Clear()
-	End Sub
-
 	Private Sub PhoneMaskedBox_Validating(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles PhoneMaskedBox.Validating
 		If Not Util.RegexUtil.Match(Util.RegexPattern.PhoneNumber, Me.PhoneMaskedBox.Text) Then
 			Me.PhoneErrorProvider.SetError(Me.PhoneMaskedBox, "Invalid Phone Number")
+		Else
+			Me.PhoneErrorProvider.Clear()
 		End If
 	End Sub
 
