@@ -32,8 +32,13 @@ Public Class EditName
     End Sub
 
     Private Sub SaveButton_Click(sender As Object, e As EventArgs) Handles SaveButton.Click
-        ' CInt throws on an empty, non-numeric or out-of-range id.
-        Dim tempUser As Model.User = New Model.User With {.UserId = CInt(Me.UserIdTextBox.Text), .UserName = Me.NameTextBox.Text}
+        Dim userId As Integer
+        ' An empty, non-numeric or out-of-range id fails without an update.
+        If Not Integer.TryParse(Me.UserIdTextBox.Text, userId) Then
+            MessageBox.Show("Operation Failed")
+            Return
+        End If
+        Dim tempUser As Model.User = New Model.User With {.UserId = userId, .UserName = Me.NameTextBox.Text}
         Dim blReturn As Boolean = UserRepository.Update(tempUser, tempUser)
 
         If blReturn = True Then

@@ -22,9 +22,12 @@ Public Class InsertPhone
         Dim phone As Phone
         Dim user As User
         Dim userId As Integer = 0
-        ' If the ID is empty or not a whole number, TryParse leaves userId at 0 and the insert
-        ' still runs.
-        Integer.TryParse(UserIdTextBox.Text, userId)
+        ' An empty or non-numeric ID, or a number that leaves the mask unfilled, fails without an
+        ' insert.
+        If Not Integer.TryParse(UserIdTextBox.Text, userId) Or Not PhoneMaskedBox.MaskCompleted Then
+            MessageBox.Show("Operation Failed")
+            Return
+        End If
         user = New User With {.UserId = userId}
         ' Text keeps the mask's literal spaces, so a full entry is saved like "02 1234 5678".
         phone = New Phone With {.User = user, .PhoneNumber = PhoneMaskedBox.Text}

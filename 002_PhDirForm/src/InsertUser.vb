@@ -45,7 +45,10 @@ Public Class InsertUser
 #Region "Save Button"
 
 	Private Sub SaveButton_Click(sender As System.Object, e As System.EventArgs) Handles SaveButton.Click
-		If Me.ValidateChildren Then
+		' Validating never cancels, which would keep the focus in a bad box, so ValidateChildren only
+		' sets or clears each box's error; nothing is saved while either error is set.
+		If Me.ValidateChildren AndAlso Me.NameTextBoxErrorProvider.GetError(Me.NameTextBox) = String.Empty AndAlso
+			Me.PhoneErrorProvider.GetError(Me.PhoneMaskedBox) = String.Empty Then
 			Dim result As Boolean = False
 			' The department is identified by name alone, and is Nothing when the list is empty.
 			Dim department As New Department With {.DepartmentName = DepartmentComboBox.SelectedItem}

@@ -82,7 +82,9 @@ Public Class Search
     End Sub
 
     Private Sub EditNameButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditNameButton.Click
-        ' Needs a selected row. Cell 0 is the UserId column.
+        ' Does nothing without a selected row, as after a search that found nothing. Cell 0 is
+        ' the UserId column.
+        If PhoneTable.SelectedRows.Count = 0 Then Return
         Dim UserId As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(0)
 
         ' show the interface
@@ -94,6 +96,7 @@ Public Class Search
     End Sub
 
     Private Sub EditPhoneButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditPhoneButton.Click
+        If PhoneTable.SelectedRows.Count = 0 Then Return
         Dim UserId As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(0)
         ' Cell 4 is the PhoneNumber column.
         Dim PhoneNumber As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(4)
@@ -107,6 +110,7 @@ Public Class Search
     End Sub
 
     Private Sub DeleteUserButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteUserButton.Click
+        If PhoneTable.SelectedRows.Count = 0 Then Return
         Dim UserName As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(1)
         Dim UserId As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(0)
 
@@ -131,6 +135,7 @@ Public Class Search
     End Sub
 
     Private Sub DeletePhoneButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeletePhoneButton.Click
+        If PhoneTable.SelectedRows.Count = 0 Then Return
         Dim PhoneNumber As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(4)
 
         ' create Phone to be passed to PhoneRepository

@@ -49,11 +49,14 @@ Partial Public Class TestForm
         screen.ResetButton.PerformClick()
         Assert.AreEqual({"", "Air"}, {screen.NameTextBox.Text, screen.DepartmentComboBox.SelectedItem})
         Assert.IsFalse(screen.PhoneMaskedBox.MaskCompleted)
-        screen.PhoneMaskedBox.Text = "04 93"
+        screen.PhoneMaskedBox.Text = "04 9333 0009"
         Dim all = Main.Instance.PhoneRepository.SelectAll.Count
-        Assert.AreEqual({"Operation Failed"}, Answering(AddressOf screen.SaveButton.PerformClick, DialogResult.OK))
+        Assert.IsEmpty(Answering(AddressOf screen.SaveButton.PerformClick))
         Assert.AreEqual("Name is required", screen.NameTextBoxErrorProvider.GetError(screen.NameTextBox))
-        Assert.AreEqual("Invalid Phone Number", screen.PhoneErrorProvider.GetError(screen.PhoneMaskedBox))
+        screen.NameTextBox.Text = "Momo"
+        screen.PhoneMaskedBox.Text = "04 93"
+        Assert.IsEmpty(Answering(AddressOf screen.SaveButton.PerformClick))
+        Assert.AreEqual({"", "Invalid Phone Number"}, {screen.NameTextBoxErrorProvider.GetError(screen.NameTextBox), screen.PhoneErrorProvider.GetError(screen.PhoneMaskedBox)})
         Assert.AreEqual(all, Main.Instance.PhoneRepository.SelectAll.Count)
     End Sub
 
@@ -90,6 +93,13 @@ Partial Public Class TestForm
             Assert.IsTrue(cells.All(Function(cell) cell.IndexOf(search.Item2, StringComparison.OrdinalIgnoreCase) >= 0))
         Next
         Assert.AreEqual(2, screen.PhoneTable.Rows.Count)
+        screen.SearchTextBox.Text = "09"
+        screen.SearchButton.PerformClick()
+        screen.PhoneTable.ClearSelection()
+        For Each button In {screen.EditNameButton, screen.EditPhoneButton, screen.DeleteUserButton, screen.DeletePhoneButton}
+            Assert.IsEmpty(Answering(AddressOf button.PerformClick))
+        Next
+        Assert.IsTrue(screen.Visible)
 
         screen.SearchByComboBox.SelectedIndex = 0
         screen.SearchButton.PerformClick()
@@ -151,6 +161,7 @@ Partial Public Class TestForm
         Assert.AreEqual(9, Main.Instance.PhoneRepository.SearchByName("Meelo").Single.User.UserId)
         editName.ResetButton.PerformClick()
         Assert.AreEqual({"", ""}, {editName.UserIdTextBox.Text, editName.NameTextBox.Text})
+        Assert.AreEqual({"Operation Failed"}, Answering(AddressOf editName.SaveButton.PerformClick, DialogResult.OK))
 
         form.BackButton.PerformClick()
         Dim editPhone = form.EditPhone

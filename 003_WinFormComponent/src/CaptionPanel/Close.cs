@@ -42,6 +42,7 @@ namespace WinFormComponent.CaptionPanel
             Rectangle box = new Rectangle((this.Width - 10) / 2, (this.Height - 10) / 2, 10, 10);
             originalG.DrawLine(pen, box.Left, box.Top, box.Right, box.Bottom);
             originalG.DrawLine(pen, box.Left, box.Bottom, box.Right, box.Top);
+            pen.Dispose();
         }
 
         private void Close_MouseEnter(object sender, EventArgs e)

@@ -66,6 +66,7 @@ namespace WinFormComponent.CaptionPanel
                     originalG.DrawRectangle(pen, rect1);
                     break;
             }
+            pen.Dispose();
         }
 
 

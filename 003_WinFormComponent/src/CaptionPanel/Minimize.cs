@@ -61,6 +61,7 @@ namespace WinFormComponent.CaptionPanel
             originalG.DrawLine(pen,
                 new Point((this.Width - 10) / 2, (this.Height - 10) / 2 + 10),
                 new Point((this.Width - 10) / 2 + 10, (this.Height - 10) / 2 + 10));
+            pen.Dispose();
         }
 
         private void Minimize_MouseEnter(object sender, EventArgs e)

@@ -26,6 +26,8 @@ Public Class TestSetupDb
             result = connection.ExecuteScalar()
         End Using
         Assert.NotNull(result)
+        ' A missing database gives DBNull, not Nothing.
+        Assert.IsNotInstanceOf(Of DBNull)(result)
     End Sub
 
     <Test()>
@@ -41,6 +43,8 @@ Public Class TestSetupDb
         End Using
 
         Assert.NotNull(result)
+        ' A missing table gives DBNull, not Nothing.
+        Assert.IsNotInstanceOf(Of DBNull)(result)
     End Sub
 #End Region
 End Class
