@@ -45,8 +45,8 @@ Public Class InsertUser
 #Region "Save Button"
 
 	Private Sub SaveButton_Click(sender As System.Object, e As System.EventArgs) Handles SaveButton.Click
-		' Validating never cancels, which would keep the focus in a bad box, so ValidateChildren only
-		' sets or clears each box's error; nothing is saved while either error is set.
+		' Validating does not cancel, as a cancel would keep the focus in a bad box, so ValidateChildren
+		' only sets or clears each box's error; nothing is saved while either error is set.
 		If Me.ValidateChildren AndAlso Me.NameTextBoxErrorProvider.GetError(Me.NameTextBox) = String.Empty AndAlso
 			Me.PhoneErrorProvider.GetError(Me.PhoneMaskedBox) = String.Empty Then
 			Dim result As Boolean = False
