@@ -28,10 +28,7 @@ Public Class Main
 
 #Region "Setup Database"
 	Private Sub SetupPhoneDb()
-		Dim phoneEx = Nothing
-		Using DbConnection = New DAL.DbConnection(DAL.DbContext.PhoneContext)
-			DAL.SetupDb.InitializeDatabase()
-		End Using
+		DAL.SetupDb.InitializeDatabase()
 	End Sub
 #End Region
 

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Text
 
 Namespace DAL
 Public Class SetupDb
@@ -17,8 +16,6 @@ Public Class SetupDb
 	''' </summary>
 	''' <remarks></remarks>
 	Friend Shared Sub InitializeDatabase()
-		Dim sqlSucess As Boolean = False
-
 		Debug.Assert(File.Exists(CreatePhoneDbFilePath), "PhoneDb_CreateDbIfNotExist.sql does not exist")
 		Debug.Assert(File.Exists(CreateTableFilePath), "PhoneDb_CreateTables.sql does not  exist")
 
@@ -27,18 +24,18 @@ Public Class SetupDb
 			Exit Sub
 		End If
 
-		Dim CreatePhoneDbSql = New StringBuilder(System.IO.File.ReadAllText(CreatePhoneDbFilePath).ToString)
-		Dim CreateTablesSql = New StringBuilder(System.IO.File.ReadAllText(CreateTableFilePath).ToString)
+		Dim CreatePhoneDbSql = File.ReadAllText(CreatePhoneDbFilePath)
+		Dim CreateTablesSql = File.ReadAllText(CreateTableFilePath)
 
 		' Runs against the master context because the phone database may not exist yet.
 		Using DbConnection As New DbConnection(DbContext.MasterContext)
-			DbConnection.CommandText = CreatePhoneDbSql.ToString
+			DbConnection.CommandText = CreatePhoneDbSql
 			' Each script is sent as one batch, so it cannot contain GO separators; the table
 			' script runs whatever this returns.
 			DbConnection.ExecuteNonQuery()
 
-			DbConnection.CommandText = CreateTablesSql.ToString
-			sqlSucess = DbConnection.ExecuteNonQuery()
+			DbConnection.CommandText = CreateTablesSql
+			DbConnection.ExecuteNonQuery()
 		End Using
 	End Sub
 #End Region
