@@ -43,12 +43,12 @@ Public Class EditPhone
     End Sub
 
     Private Sub SaveButton_Click(sender As System.Object, e As System.EventArgs) Handles SaveButton.Click
-        Dim op As Boolean
-        Dim ops As New PhDir.Model.Phone With {.PhoneNumber = OldPhoneTextBox.Text}
-        Dim nps As New PhDir.Model.Phone With {.PhoneNumber = NewPhoneMaskedBox.Text}
+        Dim result As Boolean
+        Dim oldPhone As New PhDir.Model.Phone With {.PhoneNumber = OldPhoneTextBox.Text}
+        Dim newPhone As New PhDir.Model.Phone With {.PhoneNumber = NewPhoneMaskedBox.Text}
 
-        op = PhoneRepository.Update(ops, nps)
-        If op = True Then
+        result = PhoneRepository.Update(oldPhone, newPhone)
+        If result = True Then
             MessageBox.Show("Operation Succeed")
         Else
             MessageBox.Show("Operation Failed")

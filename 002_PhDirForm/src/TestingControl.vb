@@ -38,7 +38,7 @@ Public Class TestingControl
     ''' <summary>
     ''' VisibleChanged fires on hiding as well as showing, so the phone list is reloaded both times.
     ''' </summary>
-    Private Sub Search_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
+    Private Sub TestingControl_VisibleChanged(sender As Object, e As EventArgs) Handles MyBase.VisibleChanged
         Phones = PhoneRepository.SelectAll()
         PopulatePhoneTable(Phones)
         SearchTextBox.Text = String.Empty
