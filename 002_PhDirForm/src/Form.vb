@@ -1,7 +1,7 @@
 Partial Public Class Form
     Inherits WinFormComponent.RegularForm
 
-    Protected Const DropShadow = &H20000
+    Protected Const DropShadow = WinFormComponent.ConstantClass.DROP_SHADOW
 
     'move borderless form
     Public Const WmNclButtonDown = &HA1

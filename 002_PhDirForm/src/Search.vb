@@ -19,7 +19,7 @@ Public Class Search
         Me.PhoneRepository = PhDir.Main.Instance.PhoneRepository
 
         ' Starts on "All" so that Go lists every entry before a mode is picked.
-        SearchByComboBox.SelectedIndex = 0
+        SearchByComboBox.SelectedIndex = Util.SearchBy.All
     End Sub
 
     Private Property DepartmentRepository As DepartmentRepository
@@ -47,13 +47,13 @@ Public Class Search
         ' Cases follow the item order of SearchByComboBox, so reordering its items changes which
         ' search runs. "All" ignores the search text.
         Select Case SearchByComboBox.SelectedIndex
-            Case 0
+            Case Util.SearchBy.All
                 Me.Phones = PhoneRepository.SelectAll
-            Case 1
+            Case Util.SearchBy.Name
                 Me.Phones = PhoneRepository.SearchByName(SearchTextBox.Text)
-            Case 2
+            Case Util.SearchBy.Department
                 Me.Phones = PhoneRepository.SearchByDepartment(SearchTextBox.Text)
-            Case 3
+            Case Util.SearchBy.PhoneNumber
                 Me.Phones = PhoneRepository.SearchPlain(SearchTextBox.Text)
         End Select
 
@@ -62,11 +62,9 @@ Public Class Search
 
     Private Sub PopulatePhoneTable(ByVal phoneList As List(Of Phone))
         PhoneTable.Rows.Clear()
-        Dim UserCount As Integer = PhoneTable.Columns.Count - 1
         For Each phoneEntry In phoneList
-            Dim UserId, DepartmentId, RowIndex As Integer
+            Dim UserId, DepartmentId As Integer
             Dim DepartmentName, UserName, PhoneNumber As String
-            RowIndex = PhoneTable.Rows.Count
             ' Every Phone needs a User with a Department, or this line throws.
             With phoneEntry.User
                 UserId = .UserId
@@ -82,24 +80,21 @@ Public Class Search
     End Sub
 
     Private Sub EditNameButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditNameButton.Click
-        ' Does nothing without a selected row, as after a search that found nothing. Cell 0 is
-        ' the UserId column.
+        ' Does nothing without a selected row, as after a search that found nothing.
         If PhoneTable.SelectedRows.Count = 0 Then Return
-        Dim UserId As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(0)
+        Dim UserId As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(Util.PhoneTableColumn.UserId)
 
         ' show the interface
-        Dim EditName As EditName = MainForm.EditName
         MainForm.HeadingLabel.Text = EditNameButton.Text
         ' Hiding first also clears the search box through VisibleChanged.
         Me.Visible = False
-        EditName.Show(CStr(UserId.Value))
+        MainForm.EditName.Show(CStr(UserId.Value))
     End Sub
 
     Private Sub EditPhoneButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditPhoneButton.Click
         If PhoneTable.SelectedRows.Count = 0 Then Return
-        Dim UserId As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(0)
-        ' Cell 4 is the PhoneNumber column.
-        Dim PhoneNumber As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(4)
+        Dim UserId As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(Util.PhoneTableColumn.UserId)
+        Dim PhoneNumber As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(Util.PhoneTableColumn.PhoneNumber)
 
         ' show the interface
         With MainForm.EditPhone
@@ -111,8 +106,8 @@ Public Class Search
 
     Private Sub DeleteUserButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteUserButton.Click
         If PhoneTable.SelectedRows.Count = 0 Then Return
-        Dim UserName As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(1)
-        Dim UserId As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(0)
+        Dim UserName As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(Util.PhoneTableColumn.UserName)
+        Dim UserId As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(Util.PhoneTableColumn.UserId)
 
         ' create User to be passed to UserRepository
         Dim User As New User
@@ -136,7 +131,7 @@ Public Class Search
 
     Private Sub DeletePhoneButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeletePhoneButton.Click
         If PhoneTable.SelectedRows.Count = 0 Then Return
-        Dim PhoneNumber As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(4)
+        Dim PhoneNumber As DataGridViewCell = PhoneTable.SelectedRows(0).Cells(Util.PhoneTableColumn.PhoneNumber)
 
         ' create Phone to be passed to PhoneRepository
         Dim Phone As New Phone
